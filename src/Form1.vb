@@ -193,9 +193,10 @@ Public Class Form1
         T = CInt(This - 2)
         If T >= 0 Then TText = Format(CInt(T), "000") Else TText = Format(CInt(T), "00")
         ' Replacing a list item can raise SelectedValueChanged; with flag False the handler's next
-        ' call returns without reloading the form.
+        ' call returns without reloading the form. Mono raises none, so flag is set back after.
         flag = False
         ComboBox0.Items.Item(This) = (TText + " = " + WeaponData(0, This))
+        flag = True
         Button1.BackColor = System.Drawing.Color.ForestGreen
     End Sub
     Private Sub LoadCombos()
