@@ -3,21 +3,25 @@
 ' events that Form1 handles, raised with the single control as sender.
 Namespace Microsoft.VisualBasic.Compatibility.VB6
 
+    Public Class ControlArray(Of T As Control)
+        Protected ReadOnly Members As New Dictionary(Of Integer, T)
+
+        Default Public ReadOnly Property Item(ByVal Index As Integer) As T
+            Get
+                Return Members(Index)
+            End Get
+        End Property
+    End Class
+
     Public Class ComboBoxArray
-        Private ReadOnly Boxes As New Dictionary(Of Integer, ComboBox)
+        Inherits ControlArray(Of ComboBox)
 
         Public Event Enter As EventHandler
         Public Event Leave As EventHandler
         Public Event SelectedIndexChanged As EventHandler
 
-        Default Public ReadOnly Property Item(ByVal Index As Integer) As ComboBox
-            Get
-                Return Boxes(Index)
-            End Get
-        End Property
-
         Public Sub SetIndex(ByVal Box As ComboBox, ByVal Index As Integer)
-            Boxes(Index) = Box
+            Members(Index) = Box
             AddHandler Box.Enter, Sub(sender, e) RaiseEvent Enter(sender, e)
             AddHandler Box.Leave, Sub(sender, e) RaiseEvent Leave(sender, e)
             AddHandler Box.SelectedIndexChanged, Sub(sender, e) RaiseEvent SelectedIndexChanged(sender, e)
@@ -25,18 +29,12 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
     End Class
 
     Public Class CheckBoxArray
-        Private ReadOnly Boxes As New Dictionary(Of Integer, CheckBox)
+        Inherits ControlArray(Of CheckBox)
 
         Public Event CheckedChanged As EventHandler
 
-        Default Public ReadOnly Property Item(ByVal Index As Integer) As CheckBox
-            Get
-                Return Boxes(Index)
-            End Get
-        End Property
-
         Public Sub SetIndex(ByVal Box As CheckBox, ByVal Index As Integer)
-            Boxes(Index) = Box
+            Members(Index) = Box
             AddHandler Box.CheckedChanged, Sub(sender, e) RaiseEvent CheckedChanged(sender, e)
         End Sub
     End Class
