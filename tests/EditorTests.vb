@@ -4,6 +4,7 @@ Public Class EditorTests
     Implements IDisposable
 
     Private ReadOnly Dir As String = Path.Combine(Path.GetTempPath(), "cc3tests")
+    Private ReadOnly TableFile As String = Path.Combine(Dir, "weapons.txt")
     Private ReadOnly Clocks As New List(Of Timer)
     Private Editor As Form1
 
@@ -13,7 +14,7 @@ Public Class EditorTests
         ' Equals.txt and tips.txt lie beside the test assembly; the editor reads them from the
         ' folder it starts in.
         Directory.SetCurrentDirectory(Path.GetDirectoryName(GetType(Form1).Assembly.Location))
-        MakeTable(6)
+        MakeTable()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -24,19 +25,19 @@ Public Class EditorTests
     End Sub
 
     ' Element k: name, description, number k - 2, a list index, a shifted list index, numbers
-    ' 10k + field, and check boxes that are ticked on odd elements for even fields.
-    Private Sub MakeTable(ByVal Count As Integer)
+    ' 10k + field, and check boxes that are ticked where field plus element is odd.
+    Private Sub MakeTable()
         Dim Names() As String = {"Header", "Blank", "Rifle M1", "Pistol P38", "MG42", "Carbine"}
         Dim Descriptions() As String = {"Rifle", "Pistol", "Machine gun"}
         Dim Lines As New List(Of String)
-        For k = 0 To Count - 1
+        For k = 0 To Names.Length - 1
             Dim Fields As New List(Of String) From {Names(k), Descriptions(k Mod 3), CStr(k - 2), CStr(k Mod 3), CStr(k Mod 2 - 1)}
             For y = 5 To 112
                 Fields.Add(If(y < 106, CStr(10 * k + y), If((y + k) Mod 2 = 1, "-1", "0")))
             Next
             Lines.Add(String.Join(vbTab, Fields))
         Next
-        File.WriteAllLines(Path.Combine(Dir, "weapons.txt"), Lines)
+        File.WriteAllLines(TableFile, Lines)
     End Sub
 
     ' Clicks the button with this caption in the next box that opens, after typing Text into its
@@ -62,14 +63,14 @@ Public Class EditorTests
         Return Parent.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(AllControls(c)))
     End Function
 
-    ' Starts the editor with the game folder already set, opening weapons.txt in it.
-    Private Function Start() As Form1
-        SaveSetting("cc3edit", "editor", "GamePath", Dir & "/")
+    ' Starts the editor with the game folder already set, or unset on a first run, opening
+    ' weapons.txt in it.
+    Private Sub Start(Optional ByVal FirstRun As Boolean = False)
+        SaveSetting("cc3edit", "editor", "GamePath", If(FirstRun, "", Dir & "/"))
         Editor = New Form1
         Answer("Open")
         Editor.Show()
-        Return Editor
-    End Function
+    End Sub
 
     Private Sub Click(ByVal Index As Integer)
         Dim Press = GetType(ToolBar).GetMethod("OnButtonClick", BindingFlags.NonPublic Or BindingFlags.Instance)
@@ -87,11 +88,8 @@ Public Class EditorTests
     End Sub
 
     <Fact> Public Sub FirstStartAsksTheFolderAndListsEveryElement()
-        SaveSetting("cc3edit", "editor", "GamePath", "")
-        Editor = New Form1
         Answer("OK", Dir)
-        Answer("Open")
-        Editor.Show()
+        Start(FirstRun:=True)
         Assert.Equal(Dir & "\", GetSetting("cc3edit", "editor", "GamePath"))
         Assert.Equal({"-02 = Header", "-01 = Blank", "000 = Rifle M1", "001 = Pistol P38", "002 = MG42", "003 = Carbine"},
                      Editor.ComboBox0.Items.Cast(Of String))
@@ -106,7 +104,8 @@ Public Class EditorTests
     End Sub
 
     <Fact> Public Sub BrowsingShowsEachKindOfField()
-        Start().ComboBox0.SelectedIndex = 4
+        Start()
+        Editor.ComboBox0.SelectedIndex = 4
         Assert.Equal("MG42", Editor.TextBox1.Text)
         Assert.Equal("Pistol", Editor.ComboBox1.Text)
         Assert.Equal("2", Editor.Weapons(2).Text)
@@ -196,11 +195,11 @@ Public Class EditorTests
         Answer("Save")
         Answer("OK")
         Click(3)
-        Dim Lines = File.ReadAllLines(Path.Combine(Dir, "weapons.txt"))
+        Dim Lines = File.ReadAllLines(TableFile)
         Assert.Equal(6, Lines.Length)
         Assert.Equal({"Sten", "Pistol", "-1", "1", "0", "15"}, Lines(1).Split(vbTab).Take(6))
         Assert.Equal(113, Lines(5).Split(vbTab).Length)
-        Assert.EndsWith(" - " & Path.Combine(Dir, "weapons.txt"), Editor.Text)
+        Assert.EndsWith(" - " & TableFile, Editor.Text)
     End Sub
 
     <Fact> Public Sub AddWeaponAppendsAZeroElementWithItsNumber()
@@ -283,13 +282,13 @@ Public Class EditorTests
 
     <Fact> Public Sub LoadFileAndSaveFileRoundTripFieldsByElement()
         Dim Data As Array = Nothing, Last As Integer
-        LoadFile(Data, Path.Combine(Dir, "weapons.txt"), Last)
+        LoadFile(Data, TableFile, Last)
         Assert.Equal(5, Last)
         Assert.Equal({112, 5}, {Data.GetUpperBound(0), Data.GetUpperBound(1)})
         Assert.Equal("MG42", Data(0, 4))
         Assert.Equal("45", Data(5, 4))
         SaveFile(Data, Path.Combine(Dir, "copy.txt"))
-        Assert.Equal(File.ReadAllLines(Path.Combine(Dir, "weapons.txt")), File.ReadAllLines(Path.Combine(Dir, "copy.txt")))
+        Assert.Equal(File.ReadAllLines(TableFile), File.ReadAllLines(Path.Combine(Dir, "copy.txt")))
     End Sub
 
     <Fact> Public Sub MissingTipsOnlyShowAMessage()
