@@ -305,6 +305,7 @@ ErrHUnd:
                 Next x
                 ToolTip1.SetToolTip(TextBox1, Buffer(0))
             Case 8
+                If Buffer(0) Is Nothing Then Exit Select
                 FormInit(WorkElem, True)
 
                 T = WorkElem - 2

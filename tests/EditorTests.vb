@@ -253,6 +253,9 @@ Public Class EditorTests
 
     <Fact> Public Sub PasteTakesEveryCopiedFieldButTheNumber()
         Start()
+        ' Before any copy there is nothing to paste.
+        Click(8)
+        Assert.Equal("15", Table()(5, 1))
         Click(7)
         Editor.ComboBox0.SelectedIndex = 3
         Click(8)
