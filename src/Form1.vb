@@ -249,7 +249,7 @@ ErrHUnd:
                 SFDialog.FileName = FileName
                 SFDialog.CheckFileExists = False
                 SFDialog.Title = "SAVE weapon data file"
-                SFDialog.ShowDialog()
+                If SFDialog.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
                 FileName = SFDialog.FileName
                 If FileName = "" Then Exit Sub
                 SaveFile(WeaponData, FileName)

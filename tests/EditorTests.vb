@@ -192,6 +192,9 @@ Public Class EditorTests
         Start()
         Editor.TextBox1.Text = "Sten"
         Click(1)
+        Answer("Cancel")
+        Click(3)
+        Assert.StartsWith("Blank" & vbTab, File.ReadAllLines(TableFile)(1))
         Answer("Save")
         Answer("OK")
         Click(3)
