@@ -47,7 +47,7 @@ Public Class Form1
         FDialog.Multiselect = False
         FDialog.Title = "Open weapon data file"
         FDialog.RestoreDirectory = False
-        FDialog.ShowDialog()
+        If FDialog.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then FDialog.FileName = ""
 
         Dim x As Integer, Q As String
         FileName = FDialog.FileName
@@ -59,7 +59,7 @@ Public Class Form1
         FileNameOnly = Mid(FileName, Len(GameDir) + 2, 1000)
 
 
-        If FileName = "" Then Me.Close()
+        If FileName = "" Then Me.Close() : Exit Sub
         LoadFile(WeaponData, FileName, LastElem)
 
         ' Equals.txt is opened by a relative name, so the program's start folder must be current

@@ -276,6 +276,11 @@ Public Class EditorTests
         Dim Second = Application.OpenForms.OfType(Of Form1).Single(Function(f) f IsNot Editor)
         Assert.Equal(6, Second.ComboBox0.Items.Count)
         Assert.Equal("Blank", Second.TextBox1.Text)
+        ' Cancelling the open dialog closes the window, with a weapons.txt in the start folder too.
+        File.Copy(TableFile, "weapons.txt", True)
+        Answer("Cancel")
+        Click(13)
+        Assert.Equal(2, Application.OpenForms.OfType(Of Form1).Count(Function(Window) Not Window.IsDisposed))
     End Sub
 
     <Fact> Public Sub GameFolderAsksAgainAndKeepsATrailingBackslash()
