@@ -90,13 +90,14 @@ ErrorHan:
 #End Region
 
     Public Sub loadtips(ByVal RecentDim As Array)
-        Dim toadd As String, i As String
+        Dim toadd As Integer, i As String
         On Error GoTo error01
         FileOpen(1, "tips.txt", OpenMode.Input)
         While (Not EOF(1))
             i = LineInput(1)
             RecentDim(toadd, 0) = i
             RecentDim(toadd, 1) = i
+            toadd = toadd + 1
         End While
         FileClose(1)
         Exit Sub

@@ -97,7 +97,9 @@ Public Class EditorTests
         Assert.Equal("Blank", Editor.TextBox1.Text)
         Assert.EndsWith("weapons.txt", Editor.FileName)
         Assert.Equal("Weapon editor - " & Editor.FileName, Editor.Text)
-        ' Equals.txt fills field 1 and both list fields; tips.txt is read without a message.
+        ' Equals.txt fills field 1 and both list fields; tips.txt is read without a message, a tip a row.
+        Dim Tips = File.ReadAllLines("tips.txt")
+        Assert.Equal(Tips, Tips.Select(Function(Tip, Row) Editor.ToolTips(Row, 1)))
         Assert.Equal(3, Editor.Weapons(1).Items.Count)
         Assert.Equal(3, Editor.Weapons(4).Items.Count)
         Assert.Equal(1, Application.OpenForms.Count)
