@@ -279,7 +279,9 @@ ErrHUnd:
                 Next x
                 ' A new weapon has every field "0" except its number, which matches its label.
                 WeaponData(2, LastElem) = CStr(LastElem - 2)
-                ComboBox0.Items.Add(CStr(LastElem - 2) + " = " + WeaponData(0, LastElem))
+                T = LastElem - 2
+                If T >= 0 Then tempstr = Format(T, "000") Else tempstr = Format(T, "00")
+                ComboBox0.Items.Add(tempstr + " = " + WeaponData(0, LastElem))
                 FormInit(WorkElem)
                 ComboBox0.SelectedIndex = WorkElem
             Case 6 'minus
@@ -325,7 +327,7 @@ ErrHUnd:
         If Temp = "" Then Temp = "c:\games\close combat 3\data\base\" : Qq = InputBox("Enter your CC3\data\base directory or press cancel.", "Set Directory", Temp)
         If CBool(ChangeDef) Then Qq = InputBox("Enter your CC3\data\base directory or press cancel.", "Set Directory", Temp)
         EnterPath = Temp
-        If Qq = "" And Temp = "" Then MsgBox("No path specified or user pressed cancel, no changes made", MsgBoxStyle.Information, "Game Path possible error") : Exit Function
+        If Qq = "" And GetSetting("cc3edit", "editor", "GamePath") = "" Then MsgBox("No path specified or user pressed cancel, no changes made", MsgBoxStyle.Information, "Game Path possible error") : Exit Function
         If Qq = "" Then Qq = Temp
 
         ' The stored path always ends with a backslash: "c:\cc3" becomes "c:\cc3\".
