@@ -15,9 +15,9 @@ Public Class Form1
 
 #End Region
 
-    Public Delegate Sub xaxaEventHandler(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Delegate Sub FieldChangedEventHandler(ByVal sender As Object, ByVal e As System.EventArgs)
 
-    Public Event xaxa As xaxaEventHandler
+    Public Event FieldChanged As FieldChangedEventHandler
 
     <STAThread()> _
     Public Shared Sub Main()
@@ -33,7 +33,7 @@ Public Class Form1
     Dim ProgName As String
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        AddHandler xaxa, AddressOf Form1_TextChanged
+        AddHandler FieldChanged, AddressOf Form1_FieldChanged
         flag = True
 
 
@@ -109,7 +109,7 @@ Public Class Form1
 
         ' The handler is detached while the controls are filled so loading a weapon does not mark
         ' it as unsaved; it must be added back at the end.
-        RemoveHandler xaxa, AddressOf Form1_TextChanged
+        RemoveHandler FieldChanged, AddressOf Form1_FieldChanged
         Dim Temp As String
         Dim y As Integer
         If Paste Then
@@ -143,7 +143,7 @@ Public Class Form1
         ComboBox1.SelectedItem = Temp
         If Temp = "" Then ComboBox1.Text = ""
 
-        AddHandler xaxa, AddressOf Form1_TextChanged
+        AddHandler FieldChanged, AddressOf Form1_FieldChanged
         value = Weapons(1).Text
 
     End Sub
@@ -361,7 +361,7 @@ ErrHUnd:
         SaveThis(WorkElem)
     End Sub
     Dim flag As Boolean
-    Private Sub Form1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Form1_FieldChanged(ByVal sender As Object, ByVal e As System.EventArgs)
 
         ' RosyBrown marks unsaved edits; saving or changing the selection sets the button back to
         ' ForestGreen.
@@ -369,19 +369,19 @@ ErrHUnd:
 
     End Sub
 
-    Private Sub vv(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBoxs.CheckedChanged
-        RaiseEvent xaxa(sender, e)
+    Private Sub CheckBoxs_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBoxs.CheckedChanged
+        RaiseEvent FieldChanged(sender, e)
 
     End Sub
-    Private Sub bb(ByVal sender As Object, ByVal e As System.EventArgs) Handles Weapons.Leave
+    Private Sub Weapons_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Weapons.Leave
         ' Leaving a field marks the weapon unsaved only when its text differs from the text
         ' captured on Enter.
         If value = CStr(sender.text) Then Exit Sub
-        RaiseEvent xaxa(sender, e)
+        RaiseEvent FieldChanged(sender, e)
 
     End Sub
-    Private Sub cc(ByVal sender As Object, ByVal e As System.EventArgs) Handles Weapons.SelectedIndexChanged
-        RaiseEvent xaxa(sender, e)
+    Private Sub Weapons_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Weapons.SelectedIndexChanged
+        RaiseEvent FieldChanged(sender, e)
 
     End Sub
     Dim value As String
