@@ -5,16 +5,16 @@ Module CCedMisc
     '***                                                                 ***
     '*** Purpose:  Save an array to a text file                         ***
     '***********************************************************************
-    Sub SaveFile(ByVal RecentDim As Array, ByVal FileName As String)
-        Dim tmpstring As String, FF As Integer, byname As Integer, i As Integer
+    Sub SaveFile(ByVal Table As Array, ByVal FileName As String)
+        Dim tmpstring As String, FF As Integer, Row As Integer, i As Integer
         FF = FreeFile()
         FileOpen(FF, FileName, OpenMode.Output)
         ' Each row is the second index and its fields the first; bounds (2, 1) write two lines of
         ' three tab-separated fields.
-        For byname = 0 To UBound(RecentDim, 2) Step 1
-            tmpstring = RecentDim(0, byname)
-            For i = 1 To UBound(RecentDim, 1)
-                tmpstring = tmpstring & Chr(9) & RecentDim(i, byname)
+        For Row = 0 To UBound(Table, 2) Step 1
+            tmpstring = Table(0, Row)
+            For i = 1 To UBound(Table, 1)
+                tmpstring = tmpstring & Chr(9) & Table(i, Row)
             Next
             PrintLine(FF, tmpstring)
         Next
@@ -26,11 +26,11 @@ Module CCedMisc
     '***                                                                 ***
     '*** Purpose: Load an existing file to a string array               ***
     '***                                                                 ***
-    '*** Inputs: RecentDim(): Results are stored here                   ***
+    '*** Inputs: Table():     Results are stored here                   ***
     '***         FileName:    File name to open                         ***
     '*** Outputs: none                                                  ***
     '***********************************************************************
-    Sub LoadFile(ByRef RecentDim As Array, ByVal FileName As String, ByRef MaxElems As Integer)
+    Sub LoadFile(ByRef Table As Array, ByVal FileName As String, ByRef LastElem As Integer)
         Dim tmpstring() As String, FF As Integer, TempLine As String
         Dim i As Integer, p1 As String, p2 As String, Bound1 As Integer
         Dim TempArray(,) As String
@@ -77,10 +77,10 @@ Module CCedMisc
 
             K = K + 1
         End While
-        RecentDim = TempArray
+        Table = TempArray
         FileClose(FF)
-        ' MaxElems is the last row index, not the count; an empty file gives -1.
-        MaxElems = K - 1
+        ' LastElem is the last row index, not the count; an empty file gives -1.
+        LastElem = K - 1
         Exit Sub
 ErrorHan:
         ' End closes the whole program, not just this routine.
@@ -89,15 +89,15 @@ ErrorHan:
     End Sub
 #End Region
 
-    Public Sub loadtips(ByVal RecentDim As Array)
-        Dim toadd As Integer, i As String
+    Public Sub loadtips(ByVal Table As Array)
+        Dim Row As Integer, TipLine As String
         On Error GoTo error01
         FileOpen(1, "tips.txt", OpenMode.Input)
         While (Not EOF(1))
-            i = LineInput(1)
-            RecentDim(toadd, 0) = i
-            RecentDim(toadd, 1) = i
-            toadd = toadd + 1
+            TipLine = LineInput(1)
+            Table(Row, 0) = TipLine
+            Table(Row, 1) = TipLine
+            Row = Row + 1
         End While
         FileClose(1)
         Exit Sub

@@ -34,7 +34,7 @@ Public Class Form1
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         AddHandler FieldChanged, AddressOf Form1_FieldChanged
-        flag = True
+        ReloadOnSelect = True
 
 
         GameDir = EnterPath
@@ -96,8 +96,8 @@ Public Class Form1
         TempElem = CInt(ComboBox0.SelectedIndex)
         Button1.BackColor = System.Drawing.Color.ForestGreen
         If TempElem >= 0 Then WorkElem = TempElem
-        If Not flag Then
-            flag = True
+        If Not ReloadOnSelect Then
+            ReloadOnSelect = True
             Exit Sub
         End If
         FormInit(WorkElem)
@@ -149,7 +149,7 @@ Public Class Form1
     End Sub
 
     Private Sub SaveThis(ByVal This As Integer, Optional ByVal Copy As Boolean = False)
-        Dim Tooltip As String
+        Dim TagText As String
         Dim y As Integer, TText As String, T As Integer
 
         Dim tempw(UBound(WeaponData, 1)) As String
@@ -161,8 +161,8 @@ Public Class Form1
             tempw(y) = WeaponData(y, This)
             TText = CStr(Weapons(y).Text)
             T = Weapons(y).SelectedIndex
-            Tooltip = CStr(Weapons(y).Tag)
-            Select Case Tooltip
+            TagText = CStr(Weapons(y).Tag)
+            Select Case TagText
                 Case ""
                     WeaponData(y, This) = TText
                 Case CStr(0)
@@ -192,11 +192,12 @@ Public Class Form1
         WeaponData(0, This) = TextBox1.Text
         T = CInt(This - 2)
         If T >= 0 Then TText = Format(CInt(T), "000") Else TText = Format(CInt(T), "00")
-        ' Replacing a list item can raise SelectedValueChanged; with flag False the handler's next
-        ' call returns without reloading the form. Mono raises none, so flag is set back after.
-        flag = False
+        ' Replacing a list item can raise SelectedValueChanged; with ReloadOnSelect False the
+        ' handler's next call returns without reloading the form. Mono raises none, so
+        ' ReloadOnSelect is set back after.
+        ReloadOnSelect = False
         ComboBox0.Items.Item(This) = (TText + " = " + WeaponData(0, This))
-        flag = True
+        ReloadOnSelect = True
         Button1.BackColor = System.Drawing.Color.ForestGreen
     End Sub
     Private Sub LoadCombos()
@@ -315,25 +316,25 @@ ErrHUnd:
                 ComboBox0.Items.Item(WorkElem) = (tempstr + " = " + WeaponData(0, WorkElem))
 
             Case 13
-                xx = New Form1
-                xx.show()
+                NewEditor = New Form1
+                NewEditor.Show()
 
         End Select
     End Sub
-    Dim xx As Object
+    Dim NewEditor As Form1
     Private Function EnterPath(Optional ByVal ChangeDef As Object = False) As String
-        Dim Qq As String, Temp As String
+        Dim Answer As String, Temp As String
         Temp = GetSetting("cc3edit", "editor", "GamePath")
-        If Temp = "" Then Temp = "c:\games\close combat 3\data\base\" : Qq = InputBox("Enter your CC3\data\base directory or press cancel.", "Set Directory", Temp)
-        If CBool(ChangeDef) Then Qq = InputBox("Enter your CC3\data\base directory or press cancel.", "Set Directory", Temp)
+        If Temp = "" Then Temp = "c:\games\close combat 3\data\base\" : Answer = InputBox("Enter your CC3\data\base directory or press cancel.", "Set Directory", Temp)
+        If CBool(ChangeDef) Then Answer = InputBox("Enter your CC3\data\base directory or press cancel.", "Set Directory", Temp)
         EnterPath = Temp
-        If Qq = "" And GetSetting("cc3edit", "editor", "GamePath") = "" Then MsgBox("No path specified or user pressed cancel, no changes made", MsgBoxStyle.Information, "Game Path possible error") : Exit Function
-        If Qq = "" Then Qq = Temp
+        If Answer = "" And GetSetting("cc3edit", "editor", "GamePath") = "" Then MsgBox("No path specified or user pressed cancel, no changes made", MsgBoxStyle.Information, "Game Path possible error") : Exit Function
+        If Answer = "" Then Answer = Temp
 
         ' The stored path always ends with a backslash: "c:\cc3" becomes "c:\cc3\".
-        If Microsoft.VisualBasic.Right(Qq, 1) <> "\" Then Qq = Qq + "\"
-        EnterPath = Qq
-        SaveSetting("cc3edit", "editor", "GamePath", Qq)
+        If Microsoft.VisualBasic.Right(Answer, 1) <> "\" Then Answer = Answer + "\"
+        EnterPath = Answer
+        SaveSetting("cc3edit", "editor", "GamePath", Answer)
     End Function
 
     Private Sub ComboBox2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles ComboBox2.KeyPress
@@ -360,7 +361,7 @@ ErrHUnd:
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         SaveThis(WorkElem)
     End Sub
-    Dim flag As Boolean
+    Dim ReloadOnSelect As Boolean
     Private Sub Form1_FieldChanged(ByVal sender As Object, ByVal e As System.EventArgs)
 
         ' RosyBrown marks unsaved edits; saving or changing the selection sets the button back to
