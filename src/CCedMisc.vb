@@ -14,7 +14,7 @@ Module CCedMisc
         For Row = 0 To UBound(Table, 2) Step 1
             tmpstring = Table(0, Row)
             For i = 1 To UBound(Table, 1)
-                tmpstring = tmpstring & Chr(9) & Table(i, Row)
+                tmpstring = tmpstring & vbTab & Table(i, Row)
             Next
             PrintLine(FF, tmpstring)
         Next
@@ -49,7 +49,7 @@ Module CCedMisc
             p1 = ""
             For i = 1 To Len(TempLine)
                 p2 = Mid(TempLine, i, 1)
-                If p2 = Chr(9) Then
+                If p2 = vbTab Then
                     ' Only the first line sizes tmpstring, so a later line with more tabs raises
                     ' an index error and ends the program through ErrorHan.
                     If K = 0 Then ReDim Preserve tmpstring(J)

@@ -28,7 +28,7 @@ Public Class Form1
     Public TekData(112, 127) As String
     Public ToolTips(112, 1) As String
     Public Buffer() As String, MaxElems As Integer, LastElem As Integer, WorkElem As Integer
-    Dim StartProgDir As Object = System.IO.Directory.GetCurrentDirectory
+    Dim StartProgDir As String = System.IO.Directory.GetCurrentDirectory
     Public GameDir As String, FileName As String, FileNameOnly As String
     Dim ProgName As String
 
@@ -72,11 +72,10 @@ Public Class Form1
         For x = 0 To LastElem
             ' The label shows the element index minus 2: element 0 shows "-02", element 5 shows
             ' "003".
-            Q = CStr(x - 2)
-            If CDbl(Q) >= 0 Then
-                Q = Format(CInt(Q), "000")
+            If x - 2 >= 0 Then
+                Q = Format(x - 2, "000")
             Else
-                Q = Format(CInt(Q), "00")
+                Q = Format(x - 2, "00")
             End If
             ComboBox0.Items.Add(Q + " = " + WeaponData(0, x))
 
@@ -128,7 +127,7 @@ Public Class Form1
             Dim x As Integer = CInt(Weapons(y).Tag)
             ' The control's Tag decides the storage form: empty is plain text, 0 is the list index
             ' as stored, 1 is the index shifted by one, and 2 is a checkbox.
-            If Weapons(y).DropDownStyle = 0 And x <> 1 Then
+            If Weapons(y).DropDownStyle = System.Windows.Forms.ComboBoxStyle.Simple And x <> 1 Then
                 Weapons(y).Text = Temp                          ' this is for all others controll inputed how text
             Else
                 Weapons(y).SelectedIndex = CInt(Temp) ' this is for specials chonse division by control.tag
@@ -165,11 +164,11 @@ Public Class Form1
             Select Case TagText
                 Case ""
                     WeaponData(y, This) = TText
-                Case CStr(0)
+                Case "0"
                     WeaponData(y, This) = T 'Don't change
-                Case CStr(1)
+                Case "1"
                     WeaponData(y, This) = CStr(T - 1)
-                Case CStr(2)
+                Case "2"
                     ' CInt of a Boolean gives -1 for checked and 0 for unchecked; CBool reads "-1"
                     ' back as True in FormInit.
                     WeaponData(y, This) = CStr(CInt(CheckBoxs(y).Checked))
@@ -229,9 +228,7 @@ Public Class Form1
                 Next
             Next item
         End While
-        Dim dum(0) As Integer
-        dum(0) = 1
-        FileClose(dum)
+        FileClose(1)
         Exit Sub
 ErrHUnd:
         MsgBox("equals.txt not found", MsgBoxStyle.Critical, "Critical Error")
@@ -240,7 +237,7 @@ ErrHUnd:
 
     Private Sub ToolBar1_ButtonClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolBarButtonClickEventArgs) Handles ToolBar1.ButtonClick
         Dim index As Integer
-        Dim tempstr As String, temp As String, x As Integer, msgRes As Integer, T As Integer
+        Dim tempstr As String, temp As String, x As Integer, msgRes As MsgBoxResult, T As Integer
 
         index = ToolBar1.Buttons.IndexOf(e.Button)
         Select Case index
@@ -287,9 +284,8 @@ ErrHUnd:
                 ComboBox0.SelectedIndex = WorkElem
             Case 6 'minus
                 msgRes = MsgBox("Remove " + WeaponData(0, LastElem) + " from table?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Weapon remove")
-                ' 6 is the Yes answer; only the last entry is removed, and elements 0 to 2 are
-                ' always kept.
-                If msgRes = 6 And LastElem > 2 Then
+                ' Only the last entry is removed, and elements 0 to 2 are always kept.
+                If msgRes = MsgBoxResult.Yes And LastElem > 2 Then
                     ' The selection moves off the last item before that item is removed from the
                     ' list.
                     If WorkElem = LastElem Then WorkElem = WorkElem - 1 : ComboBox0.SelectedIndex = WorkElem
@@ -322,11 +318,11 @@ ErrHUnd:
         End Select
     End Sub
     Dim NewEditor As Form1
-    Private Function EnterPath(Optional ByVal ChangeDef As Object = False) As String
+    Private Function EnterPath(Optional ByVal ChangeDef As Boolean = False) As String
         Dim Answer As String, Temp As String
         Temp = GetSetting("cc3edit", "editor", "GamePath")
         If Temp = "" Then Temp = "c:\games\close combat 3\data\base\" : Answer = InputBox("Enter your CC3\data\base directory or press cancel.", "Set Directory", Temp)
-        If CBool(ChangeDef) Then Answer = InputBox("Enter your CC3\data\base directory or press cancel.", "Set Directory", Temp)
+        If ChangeDef Then Answer = InputBox("Enter your CC3\data\base directory or press cancel.", "Set Directory", Temp)
         EnterPath = Temp
         If Answer = "" And GetSetting("cc3edit", "editor", "GamePath") = "" Then MsgBox("No path specified or user pressed cancel, no changes made", MsgBoxStyle.Information, "Game Path possible error") : Exit Function
         If Answer = "" Then Answer = Temp
