@@ -321,10 +321,11 @@ ErrHUnd:
     Private Function EnterPath(Optional ByVal ChangeDef As Boolean = False) As String
         Dim Answer As String, Temp As String
         Temp = GetSetting("cc3edit", "editor", "GamePath")
+        Dim StoredPath As String = Temp
         If Temp = "" Then Temp = "c:\games\close combat 3\data\base\" : Answer = InputBox("Enter your CC3\data\base directory or press cancel.", "Set Directory", Temp)
         If ChangeDef Then Answer = InputBox("Enter your CC3\data\base directory or press cancel.", "Set Directory", Temp)
         EnterPath = Temp
-        If Answer = "" And GetSetting("cc3edit", "editor", "GamePath") = "" Then MsgBox("No path specified or user pressed cancel, no changes made", MsgBoxStyle.Information, "Game Path possible error") : Exit Function
+        If Answer = "" And StoredPath = "" Then MsgBox("No path specified or user pressed cancel, no changes made", MsgBoxStyle.Information, "Game Path possible error") : Exit Function
         If Answer = "" Then Answer = Temp
 
         ' The stored path always ends with a backslash: "c:\cc3" becomes "c:\cc3\".
